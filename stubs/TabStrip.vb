@@ -1,0 +1,150 @@
+' Stand-in for the Telerik.Web.UI tab strip and multi-page controls (see Controls.vb). Hidden tabs
+' and page views are not rendered; a click on a tab shows its page view in the browser.
+
+Namespace Telerik.Web.UI
+
+    Public Class RadTabCollection
+        Inherits ControlItemCollection(Of RadTab)
+
+        Public Sub New(ByVal owner As Control)
+            MyBase.New(owner)
+        End Sub
+    End Class
+
+    Public Class RadTab
+        Inherits Control
+
+        Public Property Text As String
+            Get
+                Return CStr(ViewState("Text"))
+            End Get
+            Set(ByVal value As String)
+                ViewState("Text") = value
+            End Set
+        End Property
+
+        Public Property Selected As Boolean
+            Get
+                Dim strip As RadTabStrip = CType(Parent, RadTabStrip)
+                Return strip.SelectedIndex = strip.Tabs.ToList().IndexOf(Me)
+            End Get
+            Set(ByVal value As Boolean)
+                Dim strip As RadTabStrip = CType(Parent, RadTabStrip)
+                If value Then
+                    strip.SelectedIndex = strip.Tabs.ToList().IndexOf(Me)
+                ElseIf Selected Then
+                    strip.SelectedIndex = -1
+                End If
+            End Set
+        End Property
+    End Class
+
+    Public Class RadTabStrip
+        Inherits WebControl
+
+        Public Sub New()
+            MyBase.New(HtmlTextWriterTag.Div)
+            Tabs = New RadTabCollection(Me)
+        End Sub
+
+        Public ReadOnly Property Tabs As RadTabCollection
+        Public Property Orientation As TabStripOrientation
+        Public Property MultiPageID As String
+        Public Property Skin As String
+
+        Public Property SelectedIndex As Integer
+            Get
+                Return CInt(If(ViewState("SelectedIndex"), -1))
+            End Get
+            Set(ByVal value As Integer)
+                ViewState("SelectedIndex") = value
+            End Set
+        End Property
+
+        Public Function FindTabByText(ByVal text As String) As RadTab
+            Return Tabs.FirstOrDefault(Function(tab) tab.Text = text)
+        End Function
+
+        Protected Overrides Sub OnPreRender(ByVal e As EventArgs)
+            MyBase.OnPreRender(e)
+            Page.ClientScript.RegisterClientScriptBlock(GetType(RadTabStrip), "Select",
+                "function RadTabStrip_Select(a, id) {" &
+                " var tabs = a.parentNode.parentNode.children; for (var i = 0; i < tabs.length; i++) tabs[i].className = 'rtsLI';" &
+                " a.parentNode.className = 'rtsLI rtsSelected';" &
+                " var view = document.getElementById(id); if (!view) return false;" &
+                " var views = view.parentNode.children; for (var j = 0; j < views.length; j++) views[j].style.display = 'none';" &
+                " view.style.display = ''; return false; }", True)
+        End Sub
+
+        Protected Overrides Sub RenderContents(ByVal writer As HtmlTextWriter)
+            Dim multiPage As RadMultiPage = TryCast(NamingContainer.FindControl(MultiPageID), RadMultiPage)
+            Dim tabs As List(Of RadTab) = Me.Tabs.ToList()
+            writer.Write("<ul class=""rtsUL"">")
+            For i As Integer = 0 To tabs.Count - 1
+                If tabs(i).Visible Then
+                    Dim target As String = ""
+                    If multiPage IsNot Nothing AndAlso i < multiPage.PageViews.Count Then target = multiPage.PageViews(i).ClientID
+                    writer.Write("<li class=""rtsLI{0}""><a href=""#"" onclick=""return RadTabStrip_Select(this, '{1}');"">{2}</a></li>",
+                                 If(tabs(i).Selected, " rtsSelected", ""), target, HttpUtility.HtmlEncode(tabs(i).Text))
+                End If
+            Next
+            writer.Write("</ul>")
+        End Sub
+    End Class
+
+    Public Class RadMultiPage
+        Inherits WebControl
+
+        Public Sub New()
+            MyBase.New(HtmlTextWriterTag.Div)
+        End Sub
+
+        Public Property SelectedIndex As Integer
+            Get
+                Return CInt(If(ViewState("SelectedIndex"), -1))
+            End Get
+            Set(ByVal value As Integer)
+                ViewState("SelectedIndex") = value
+            End Set
+        End Property
+
+        Public ReadOnly Property PageViews As List(Of RadPageView)
+            Get
+                Return Controls.OfType(Of RadPageView)().ToList()
+            End Get
+        End Property
+
+        Public Function FindPageViewByID(ByVal id As String) As RadPageView
+            Return PageViews.FirstOrDefault(Function(view) view.ID = id)
+        End Function
+    End Class
+
+    Public Class RadPageView
+        Inherits WebControl
+
+        Public Sub New()
+            MyBase.New(HtmlTextWriterTag.Div)
+        End Sub
+
+        Public Property Selected As Boolean
+            Get
+                Dim multiPage As RadMultiPage = CType(Parent, RadMultiPage)
+                Return multiPage.SelectedIndex = multiPage.PageViews.IndexOf(Me)
+            End Get
+            Set(ByVal value As Boolean)
+                Dim multiPage As RadMultiPage = CType(Parent, RadMultiPage)
+                If value Then
+                    multiPage.SelectedIndex = multiPage.PageViews.IndexOf(Me)
+                ElseIf Selected Then
+                    multiPage.SelectedIndex = -1
+                End If
+            End Set
+        End Property
+
+        Protected Overrides Sub Render(ByVal writer As HtmlTextWriter)
+            If Not Selected Then Attributes.CssStyle("display") = "none"
+            MyBase.Render(writer)
+        End Sub
+    End Class
+
+End Namespace
