@@ -13,25 +13,7 @@ Namespace Telerik.Web.UI
     End Class
 
     Public Class RadListBoxItem
-        Inherits Control
-
-        Public Property Text As String
-            Get
-                Return CStr(ViewState("Text"))
-            End Get
-            Set(ByVal value As String)
-                ViewState("Text") = value
-            End Set
-        End Property
-
-        Public Property Value As String
-            Get
-                Return CStr(ViewState("Value"))
-            End Get
-            Set(ByVal value As String)
-                ViewState("Value") = value
-            End Set
-        End Property
+        Inherits ControlItem
 
         Public Property Enabled As Boolean
             Get
@@ -106,25 +88,7 @@ Namespace Telerik.Web.UI
     End Class
 
     Public Class RadComboBoxItem
-        Inherits Control
-
-        Public Property Text As String
-            Get
-                Return CStr(ViewState("Text"))
-            End Get
-            Set(ByVal value As String)
-                ViewState("Text") = value
-            End Set
-        End Property
-
-        Public Property Value As String
-            Get
-                Return CStr(ViewState("Value"))
-            End Get
-            Set(ByVal value As String)
-                ViewState("Value") = value
-            End Set
-        End Property
+        Inherits ControlItem
     End Class
 
     Public Class RadComboBox

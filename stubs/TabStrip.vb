@@ -12,16 +12,7 @@ Namespace Telerik.Web.UI
     End Class
 
     Public Class RadTab
-        Inherits Control
-
-        Public Property Text As String
-            Get
-                Return CStr(ViewState("Text"))
-            End Get
-            Set(ByVal value As String)
-                ViewState("Text") = value
-            End Set
-        End Property
+        Inherits ControlItem
 
         Public Property Selected As Boolean
             Get
