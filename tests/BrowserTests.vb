@@ -18,7 +18,10 @@ Public Class BrowserTests
         Dim Host As IPage = Await Browser.NewPageAsync()
         If Errors IsNot Nothing Then AddHandler Host.PageError, Sub(Sender, E) Errors.Add(E.Message)
         Await Host.GoToAsync(Site.BaseUrl & "/popuphost.html")
-        Return (Host, Host.Frames.Single(Function(Frame) Frame.Url.EndsWith(SiteFixture.PagePath)))
+        Dim Dialog As IFrame = Host.Frames.Single(Function(Frame) Frame.Url.EndsWith(SiteFixture.PagePath))
+        ' The page sizes and centres the dialog in pageLoad, which can run after the load event.
+        Await Dialog.WaitForFunctionAsync("() => Sys.Application.get_isInitialized()", New WaitForFunctionOptions)
+        Return (Host, Dialog)
     End Function
 
     Private Shared Function Launch() As Task(Of IBrowser)
