@@ -3,6 +3,37 @@
 
 Namespace Telerik.Web.UI
 
+    ''' <summary>A control of whose child controls of type T one is selected.</summary>
+    Public MustInherit Class SelectingControl(Of T As Control)
+        Inherits WebControl
+
+        Protected Sub New()
+            MyBase.New(HtmlTextWriterTag.Div)
+        End Sub
+
+        Public Property SelectedIndex As Integer
+            Get
+                Return CInt(If(ViewState("SelectedIndex"), -1))
+            End Get
+            Set(ByVal value As Integer)
+                ViewState("SelectedIndex") = value
+            End Set
+        End Property
+
+        Friend Property IsSelected(ByVal item As T) As Boolean
+            Get
+                Return SelectedIndex = Controls.OfType(Of T)().ToList().IndexOf(item)
+            End Get
+            Set(ByVal value As Boolean)
+                If value Then
+                    SelectedIndex = Controls.OfType(Of T)().ToList().IndexOf(item)
+                ElseIf IsSelected(item) Then
+                    SelectedIndex = -1
+                End If
+            End Set
+        End Property
+    End Class
+
     Public Class RadTabCollection
         Inherits ControlItemCollection(Of RadTab)
 
@@ -16,25 +47,18 @@ Namespace Telerik.Web.UI
 
         Public Property Selected As Boolean
             Get
-                Dim strip As RadTabStrip = CType(Parent, RadTabStrip)
-                Return strip.SelectedIndex = strip.Tabs.ToList().IndexOf(Me)
+                Return CType(Parent, RadTabStrip).IsSelected(Me)
             End Get
             Set(ByVal value As Boolean)
-                Dim strip As RadTabStrip = CType(Parent, RadTabStrip)
-                If value Then
-                    strip.SelectedIndex = strip.Tabs.ToList().IndexOf(Me)
-                ElseIf Selected Then
-                    strip.SelectedIndex = -1
-                End If
+                CType(Parent, RadTabStrip).IsSelected(Me) = value
             End Set
         End Property
     End Class
 
     Public Class RadTabStrip
-        Inherits WebControl
+        Inherits SelectingControl(Of RadTab)
 
         Public Sub New()
-            MyBase.New(HtmlTextWriterTag.Div)
             Tabs = New RadTabCollection(Me)
         End Sub
 
@@ -42,15 +66,6 @@ Namespace Telerik.Web.UI
         Public Property Orientation As TabStripOrientation
         Public Property MultiPageID As String
         Public Property Skin As String
-
-        Public Property SelectedIndex As Integer
-            Get
-                Return CInt(If(ViewState("SelectedIndex"), -1))
-            End Get
-            Set(ByVal value As Integer)
-                ViewState("SelectedIndex") = value
-            End Set
-        End Property
 
         Public Function FindTabByText(ByVal text As String) As RadTab
             Return Tabs.FirstOrDefault(Function(tab) tab.Text = text)
@@ -84,20 +99,7 @@ Namespace Telerik.Web.UI
     End Class
 
     Public Class RadMultiPage
-        Inherits WebControl
-
-        Public Sub New()
-            MyBase.New(HtmlTextWriterTag.Div)
-        End Sub
-
-        Public Property SelectedIndex As Integer
-            Get
-                Return CInt(If(ViewState("SelectedIndex"), -1))
-            End Get
-            Set(ByVal value As Integer)
-                ViewState("SelectedIndex") = value
-            End Set
-        End Property
+        Inherits SelectingControl(Of RadPageView)
 
         Public ReadOnly Property PageViews As List(Of RadPageView)
             Get
@@ -119,16 +121,10 @@ Namespace Telerik.Web.UI
 
         Public Property Selected As Boolean
             Get
-                Dim multiPage As RadMultiPage = CType(Parent, RadMultiPage)
-                Return multiPage.SelectedIndex = multiPage.PageViews.IndexOf(Me)
+                Return CType(Parent, RadMultiPage).IsSelected(Me)
             End Get
             Set(ByVal value As Boolean)
-                Dim multiPage As RadMultiPage = CType(Parent, RadMultiPage)
-                If value Then
-                    multiPage.SelectedIndex = multiPage.PageViews.IndexOf(Me)
-                ElseIf Selected Then
-                    multiPage.SelectedIndex = -1
-                End If
+                CType(Parent, RadMultiPage).IsSelected(Me) = value
             End Set
         End Property
 
