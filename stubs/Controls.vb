@@ -73,27 +73,12 @@ Namespace Telerik.Web.UI
         End Sub
     End Class
 
-    ''' <summary>An item of a list control, kept in its view state.</summary>
+    ''' <summary>An item of a list control.</summary>
     Public Class ControlItem
         Inherits Control
 
         Public Property Text As String
-            Get
-                Return CStr(ViewState("Text"))
-            End Get
-            Set(ByVal value As String)
-                ViewState("Text") = value
-            End Set
-        End Property
-
         Public Property Value As String
-            Get
-                Return CStr(ViewState("Value"))
-            End Get
-            Set(ByVal value As String)
-                ViewState("Value") = value
-            End Set
-        End Property
     End Class
 
     ''' <summary>The items of a list control are its child controls of type T.</summary>

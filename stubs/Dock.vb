@@ -63,13 +63,6 @@ Namespace Telerik.Web.UI
         Public Property AllowedZones As String() = New String() {}
 
         Public Property Title As String
-            Get
-                Return CStr(ViewState("Title"))
-            End Get
-            Set(ByVal value As String)
-                ViewState("Title") = value
-            End Set
-        End Property
 
         ''' <summary>Starts as the zone that the dock is declared in.</summary>
         Public Property DockZoneID As String

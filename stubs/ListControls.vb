@@ -15,14 +15,7 @@ Namespace Telerik.Web.UI
     Public Class RadListBoxItem
         Inherits ControlItem
 
-        Public Property Enabled As Boolean
-            Get
-                Return CBool(If(ViewState("Enabled"), True))
-            End Get
-            Set(ByVal value As Boolean)
-                ViewState("Enabled") = value
-            End Set
-        End Property
+        Public Property Enabled As Boolean = True
 
         Public Property Checked As Boolean
             Get
