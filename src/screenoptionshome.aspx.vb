@@ -407,6 +407,11 @@ Public Class preferences_screenoptionshome
     End Sub
 
     Protected Sub SaveButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SaveButton.Click
+        ' A record count that RegularExpressionValidator50 refuses is neither kept nor saved.
+        If Page.IsValid = False Then
+            Exit Sub
+        End If
+
         ' This is stored before the zone check, so it stays in the session even when the save is
         ' refused.
         Session("HomePage_Records") = NumberOfRecords.Text
