@@ -197,14 +197,14 @@ Public Class preferences_screenoptionshome
 
                 Dim DockZone1, DockZone2, DockZone3, DockZone4 As String()
 
-                Dim Zone1Panel As String = ""
-                Dim Zone2Panel As String = ""
-                Dim Zone3Panel As String = ""
-                Dim Zone4Panel As String = ""
-                Dim Zone1PanelVisible As Boolean = False
-                Dim Zone2PanelVisible As Boolean = False
-                Dim Zone3PanelVisible As Boolean = False
-                Dim Zone4PanelVisible As Boolean = False
+                Dim SearchPasswordsZone As String = ""
+                Dim FavoritePasswordsZone As String = ""
+                Dim RecentPasswordsZone As String = ""
+                Dim FavoritePasswordListsZone As String = ""
+                Dim SearchPasswordsVisible As Boolean = False
+                Dim FavoritePasswordsVisible As Boolean = False
+                Dim RecentPasswordsVisible As Boolean = False
+                Dim FavoritePasswordListsVisible As Boolean = False
 
                 Dim AllData() As String = AllPanels.Split(";")
                 DockZone1 = AllData(0).Split(":")
@@ -212,29 +212,27 @@ Public Class preferences_screenoptionshome
                 DockZone3 = AllData(2).Split(":")
                 DockZone4 = AllData(3).Split(":")
 
-                ' Zone1Panel holds the zone ID where the Search Passwords panel sits, not the
-                ' panel found in Zone1. The same holds for the other three pairs.
-                Zone1Panel = ExtractZoneName("Search Passwords", DockZone1, DockZone2, DockZone3, DockZone4)
-                Zone1PanelVisible = ExtractZoneVisibility("Search Passwords", DockZone1, DockZone2, DockZone3, DockZone4)
+                SearchPasswordsZone = ExtractZoneName("Search Passwords", DockZone1, DockZone2, DockZone3, DockZone4)
+                SearchPasswordsVisible = ExtractZoneVisibility("Search Passwords", DockZone1, DockZone2, DockZone3, DockZone4)
 
-                Zone2Panel = ExtractZoneName("Favorite Passwords", DockZone1, DockZone2, DockZone3, DockZone4)
-                Zone2PanelVisible = ExtractZoneVisibility("Favorite Passwords", DockZone1, DockZone2, DockZone3, DockZone4)
+                FavoritePasswordsZone = ExtractZoneName("Favorite Passwords", DockZone1, DockZone2, DockZone3, DockZone4)
+                FavoritePasswordsVisible = ExtractZoneVisibility("Favorite Passwords", DockZone1, DockZone2, DockZone3, DockZone4)
 
-                Zone3Panel = ExtractZoneName("Recent Passwords", DockZone1, DockZone2, DockZone3, DockZone4)
-                Zone3PanelVisible = ExtractZoneVisibility("Recent Passwords", DockZone1, DockZone2, DockZone3, DockZone4)
+                RecentPasswordsZone = ExtractZoneName("Recent Passwords", DockZone1, DockZone2, DockZone3, DockZone4)
+                RecentPasswordsVisible = ExtractZoneVisibility("Recent Passwords", DockZone1, DockZone2, DockZone3, DockZone4)
 
-                Zone4Panel = ExtractZoneName("Favorite Password Lists", DockZone1, DockZone2, DockZone3, DockZone4)
-                Zone4PanelVisible = ExtractZoneVisibility("Favorite Password Lists", DockZone1, DockZone2, DockZone3, DockZone4)
+                FavoritePasswordListsZone = ExtractZoneName("Favorite Password Lists", DockZone1, DockZone2, DockZone3, DockZone4)
+                FavoritePasswordListsVisible = ExtractZoneVisibility("Favorite Password Lists", DockZone1, DockZone2, DockZone3, DockZone4)
 
-                ShowSearchPasswords.Checked = Zone1PanelVisible
-                ShowFavoritePasswords.Checked = Zone2PanelVisible
-                ShowRecentPasswords.Checked = Zone3PanelVisible
-                ShowFavoritePasswordLists.Checked = Zone4PanelVisible
+                ShowSearchPasswords.Checked = SearchPasswordsVisible
+                ShowFavoritePasswords.Checked = FavoritePasswordsVisible
+                ShowRecentPasswords.Checked = RecentPasswordsVisible
+                ShowFavoritePasswordLists.Checked = FavoritePasswordListsVisible
 
-                SearchPasswordsDock.DockZoneID = Zone1Panel
-                FavoritePasswordsDock.DockZoneID = Zone2Panel
-                RecentPasswordsDock.DockZoneID = Zone3Panel
-                FavoritePasswordListsDock.DockZoneID = Zone4Panel
+                SearchPasswordsDock.DockZoneID = SearchPasswordsZone
+                FavoritePasswordsDock.DockZoneID = FavoritePasswordsZone
+                RecentPasswordsDock.DockZoneID = RecentPasswordsZone
+                FavoritePasswordListsDock.DockZoneID = FavoritePasswordListsZone
             Else
                 ShowSearchPasswords.Checked = True
                 ShowFavoritePasswords.Checked = True
