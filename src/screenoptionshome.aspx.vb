@@ -256,7 +256,7 @@ Public Class preferences_screenoptionshome
         Dim Results As Boolean = True
         Dim DockSettings As String = CType(Session("DockSettings"), String)
 
-        Dim Zone1(), Zone2(), Zone3(), Zone4() As String
+        Dim DockZone1(), DockZone2(), DockZone3(), DockZone4() As String
         Dim AllData() As String = DockSettings.Split(";")
 
 
@@ -264,38 +264,38 @@ Public Class preferences_screenoptionshome
         ' fails the check. Each part must be "ZoneN:Title:Visible", with N matching its position,
         ' one of the four panel titles and the exact text "True" or "False".
         If AllData.Length = "4" Then
-            Zone1 = AllData(0).Split(":")
-            If Zone1.Length <> "3" Then
+            DockZone1 = AllData(0).Split(":")
+            If DockZone1.Length <> "3" Then
                 Results = False
             Else
-                If (Zone1(0) <> "Zone1") Or (Zone1(1) <> "Search Passwords" And Zone1(1) <> "Favorite Passwords" And Zone1(1) <> "Recent Passwords" And Zone1(1) <> "Favorite Password Lists") Or (Zone1(2) <> "True" And Zone1(2) <> "False") Then
+                If (DockZone1(0) <> "Zone1") Or (DockZone1(1) <> "Search Passwords" And DockZone1(1) <> "Favorite Passwords" And DockZone1(1) <> "Recent Passwords" And DockZone1(1) <> "Favorite Password Lists") Or (DockZone1(2) <> "True" And DockZone1(2) <> "False") Then
                     Results = False
                 End If
             End If
 
-            Zone2 = AllData(1).Split(":")
-            If Zone2.Length <> "3" Then
+            DockZone2 = AllData(1).Split(":")
+            If DockZone2.Length <> "3" Then
                 Results = False
             Else
-                If (Zone2(0) <> "Zone2") Or (Zone2(1) <> "Search Passwords" And Zone2(1) <> "Favorite Passwords" And Zone2(1) <> "Recent Passwords" And Zone2(1) <> "Favorite Password Lists") Or (Zone2(2) <> "True" And Zone2(2) <> "False") Then
+                If (DockZone2(0) <> "Zone2") Or (DockZone2(1) <> "Search Passwords" And DockZone2(1) <> "Favorite Passwords" And DockZone2(1) <> "Recent Passwords" And DockZone2(1) <> "Favorite Password Lists") Or (DockZone2(2) <> "True" And DockZone2(2) <> "False") Then
                     Results = False
                 End If
             End If
 
-            Zone3 = AllData(2).Split(":")
-            If Zone3.Length <> "3" Then
+            DockZone3 = AllData(2).Split(":")
+            If DockZone3.Length <> "3" Then
                 Results = False
             Else
-                If (Zone3(0) <> "Zone3") Or (Zone3(1) <> "Search Passwords" And Zone3(1) <> "Favorite Passwords" And Zone3(1) <> "Recent Passwords" And Zone3(1) <> "Favorite Password Lists") Or (Zone3(2) <> "True" And Zone3(2) <> "False") Then
+                If (DockZone3(0) <> "Zone3") Or (DockZone3(1) <> "Search Passwords" And DockZone3(1) <> "Favorite Passwords" And DockZone3(1) <> "Recent Passwords" And DockZone3(1) <> "Favorite Password Lists") Or (DockZone3(2) <> "True" And DockZone3(2) <> "False") Then
                     Results = False
                 End If
             End If
 
-            Zone4 = AllData(3).Split(":")
-            If Zone4.Length <> "3" Then
+            DockZone4 = AllData(3).Split(":")
+            If DockZone4.Length <> "3" Then
                 Results = False
             Else
-                If (Zone4(0) <> "Zone4") Or (Zone4(1) <> "Search Passwords" And Zone4(1) <> "Favorite Passwords" And Zone4(1) <> "Recent Passwords" And Zone4(1) <> "Favorite Password Lists") Or (Zone4(2) <> "True" And Zone4(2) <> "False") Then
+                If (DockZone4(0) <> "Zone4") Or (DockZone4(1) <> "Search Passwords" And DockZone4(1) <> "Favorite Passwords" And DockZone4(1) <> "Recent Passwords" And DockZone4(1) <> "Favorite Password Lists") Or (DockZone4(2) <> "True" And DockZone4(2) <> "False") Then
                     Results = False
                 End If
             End If
