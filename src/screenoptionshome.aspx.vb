@@ -309,19 +309,19 @@ Public Class preferences_screenoptionshome
     ''' <summary>
     ''' This returns the last zone whose title matches, or "" when no zone holds that title.
     ''' </summary>
-    Public Function ExtractZoneName(ByVal Zone As String, ByVal Zone1Data() As String, ByVal Zone2Data() As String, ByVal Zone3Data() As String, ByVal Zone4Data() As String) As String
+    Public Function ExtractZoneName(ByVal Title As String, ByVal Zone1Data() As String, ByVal Zone2Data() As String, ByVal Zone3Data() As String, ByVal Zone4Data() As String) As String
         Dim Results As String = ""
 
-        If Zone1Data(1) = Zone Then
+        If Zone1Data(1) = Title Then
             Results = "Zone1"
         End If
-        If Zone2Data(1) = Zone Then
+        If Zone2Data(1) = Title Then
             Results = "Zone2"
         End If
-        If Zone3Data(1) = Zone Then
+        If Zone3Data(1) = Title Then
             Results = "Zone3"
         End If
-        If Zone4Data(1) = Zone Then
+        If Zone4Data(1) = Title Then
             Results = "Zone4"
         End If
 
@@ -331,19 +331,19 @@ Public Class preferences_screenoptionshome
     ''' <summary>
     ''' This returns False when no zone holds the title. The last matching zone wins.
     ''' </summary>
-    Public Function ExtractZoneVisibility(ByVal Zone As String, ByVal Zone1Data() As String, ByVal Zone2Data() As String, ByVal Zone3Data() As String, ByVal Zone4Data() As String) As Boolean
+    Public Function ExtractZoneVisibility(ByVal Title As String, ByVal Zone1Data() As String, ByVal Zone2Data() As String, ByVal Zone3Data() As String, ByVal Zone4Data() As String) As Boolean
         Dim Results As Boolean = False
 
-        If Zone1Data(1) = Zone Then
+        If Zone1Data(1) = Title Then
             Results = CType(Zone1Data(2), Boolean)
         End If
-        If Zone2Data(1) = Zone Then
+        If Zone2Data(1) = Title Then
             Results = CType(Zone2Data(2), Boolean)
         End If
-        If Zone3Data(1) = Zone Then
+        If Zone3Data(1) = Title Then
             Results = CType(Zone3Data(2), Boolean)
         End If
-        If Zone4Data(1) = Zone Then
+        If Zone4Data(1) = Title Then
             Results = CType(Zone4Data(2), Boolean)
         End If
 
@@ -489,21 +489,21 @@ Public Class preferences_screenoptionshome
     End Function
 
     ''' <summary>
-    ''' The parameter holds a dock title. An unknown title gives False.
+    ''' An unknown title gives False.
     ''' </summary>
-    Public Function ExtractDockVisibility(ByVal Zone As String) As Boolean
+    Public Function ExtractDockVisibility(ByVal Title As String) As Boolean
         Dim Results As Boolean = False
 
-        If Zone = "Search Passwords" Then
+        If Title = "Search Passwords" Then
             Results = ShowSearchPasswords.Checked
         End If
-        If Zone = "Favorite Passwords" Then
+        If Title = "Favorite Passwords" Then
             Results = ShowFavoritePasswords.Checked
         End If
-        If Zone = "Recent Passwords" Then
+        If Title = "Recent Passwords" Then
             Results = ShowRecentPasswords.Checked
         End If
-        If Zone = "Favorite Password Lists" Then
+        If Title = "Favorite Password Lists" Then
             Results = ShowFavoritePasswordLists.Checked
         End If
 
