@@ -263,9 +263,9 @@ Public Class preferences_screenoptionshome
         ' The settings must be exactly four ";" parts, so a trailing ";" gives five parts and
         ' fails the check. Each part must be "ZoneN:Title:Visible", with N matching its position,
         ' one of the four panel titles and the exact text "True" or "False".
-        If AllData.Length = "4" Then
+        If AllData.Length = 4 Then
             DockZone1 = AllData(0).Split(":")
-            If DockZone1.Length <> "3" Then
+            If DockZone1.Length <> 3 Then
                 Results = False
             Else
                 If (DockZone1(0) <> "Zone1") Or (DockZone1(1) <> "Search Passwords" And DockZone1(1) <> "Favorite Passwords" And DockZone1(1) <> "Recent Passwords" And DockZone1(1) <> "Favorite Password Lists") Or (DockZone1(2) <> "True" And DockZone1(2) <> "False") Then
@@ -274,7 +274,7 @@ Public Class preferences_screenoptionshome
             End If
 
             DockZone2 = AllData(1).Split(":")
-            If DockZone2.Length <> "3" Then
+            If DockZone2.Length <> 3 Then
                 Results = False
             Else
                 If (DockZone2(0) <> "Zone2") Or (DockZone2(1) <> "Search Passwords" And DockZone2(1) <> "Favorite Passwords" And DockZone2(1) <> "Recent Passwords" And DockZone2(1) <> "Favorite Password Lists") Or (DockZone2(2) <> "True" And DockZone2(2) <> "False") Then
@@ -283,7 +283,7 @@ Public Class preferences_screenoptionshome
             End If
 
             DockZone3 = AllData(2).Split(":")
-            If DockZone3.Length <> "3" Then
+            If DockZone3.Length <> 3 Then
                 Results = False
             Else
                 If (DockZone3(0) <> "Zone3") Or (DockZone3(1) <> "Search Passwords" And DockZone3(1) <> "Favorite Passwords" And DockZone3(1) <> "Recent Passwords" And DockZone3(1) <> "Favorite Password Lists") Or (DockZone3(2) <> "True" And DockZone3(2) <> "False") Then
@@ -292,7 +292,7 @@ Public Class preferences_screenoptionshome
             End If
 
             DockZone4 = AllData(3).Split(":")
-            If DockZone4.Length <> "3" Then
+            If DockZone4.Length <> 3 Then
                 Results = False
             Else
                 If (DockZone4(0) <> "Zone4") Or (DockZone4(1) <> "Search Passwords" And DockZone4(1) <> "Favorite Passwords" And DockZone4(1) <> "Recent Passwords" And DockZone4(1) <> "Favorite Password Lists") Or (DockZone4(2) <> "True" And DockZone4(2) <> "False") Then
@@ -472,16 +472,16 @@ Public Class preferences_screenoptionshome
     Public Function OneDockPerZone() As Boolean
         Dim Results As Boolean = True
 
-        If Zone1.Docks.Count <> "1" Then
+        If Zone1.Docks.Count <> 1 Then
             Results = False
         End If
-        If Zone2.Docks.Count <> "1" Then
+        If Zone2.Docks.Count <> 1 Then
             Results = False
         End If
-        If Zone3.Docks.Count <> "1" Then
+        If Zone3.Docks.Count <> 1 Then
             Results = False
         End If
-        If Zone4.Docks.Count <> "1" Then
+        If Zone4.Docks.Count <> 1 Then
             Results = False
         End If
 
