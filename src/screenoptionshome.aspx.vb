@@ -351,9 +351,6 @@ Public Class preferences_screenoptionshome
     End Function
 
     Public Sub ApplyScreenCustomisations()
-        Dim OutPut As String = ""
-        Dim dt As New DataTable
-
         ' Number of Records
         NumberOfRecords.Text = CType(Session("HomePage_Records"), String)
 
@@ -379,8 +376,7 @@ Public Class preferences_screenoptionshome
     End Sub
 
     Public Sub QueryHomePageColumns()
-        Dim dt As New DataTable
-        dt = PasswordList.QueryHomePageColumns("S")
+        Dim dt As DataTable = PasswordList.QueryHomePageColumns("S")
 
         Dim dr As DataRow
         ' With no stored row, the checkbox states from the markup stay as they are.
@@ -419,7 +415,6 @@ Public Class preferences_screenoptionshome
         If OneDockPerZone() Then
 
             Dim NewDockSettings As String = ""
-            Dim GraphCode As String
 
             ' Dock titles are written as they are, and the next load accepts only the four known
             ' titles. Any other title makes the whole layout fall back to the defaults.
@@ -458,8 +453,7 @@ Public Class preferences_screenoptionshome
 
             ' SaveAndClose is a client-side function that runs after the response reaches the
             ' browser.
-            GraphCode = "SaveAndClose();"
-            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "CloseWindow", GraphCode.ToString(), True)
+            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "CloseWindow", "SaveAndClose();", True)
         Else
             ' Apart from the record count, nothing is saved when the zones are not one panel each.
             RadAjaxManager1.Alert("You must only have one Panel per Zone before you can save any changes.")
